@@ -21,7 +21,7 @@ Partial Class ButtonOnClick
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label
-        Me.CustomButton2 = New Renbeto.BrireTro.CustomButton
+        Me.CustomButton2 = New BrireTro.CustomButton
         Me.SuspendLayout()
         '
         'Label1
@@ -60,6 +60,6 @@ Partial Class ButtonOnClick
 
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents CustomButton2 As Renbeto.BrireTro.CustomButton
+    Friend WithEvents CustomButton2 As BrireTro.CustomButton
 
 End Class

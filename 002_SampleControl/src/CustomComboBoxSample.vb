@@ -1,4 +1,4 @@
-Imports Nicevision.BrireTro
+Imports BrireTro
 ''' <summary>
 ''' lblTitle and lblDescription are not created in this class's designer code; they come from
 ''' SampleBaseForm and only get their text here.

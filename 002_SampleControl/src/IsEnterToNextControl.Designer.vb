@@ -20,13 +20,13 @@ Partial Class IsEnterToNextControl
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox2 = New System.Windows.Forms.GroupBox()
-        Me.CustomNumericTextBox1 = New Nicevision.BrireTro.CustomNumericTextBox()
-        Me.CustomRadioButton1 = New Nicevision.BrireTro.CustomRadioButton()
-        Me.CustomCheckBox1 = New Nicevision.BrireTro.CustomCheckBox()
-        Me.CustomNumericUpDown1 = New Nicevision.BrireTro.CustomNumericUpDown()
-        Me.CustomDateTimePicker1 = New Nicevision.BrireTro.CustomDateTimePicker()
-        Me.CustomComboBox1 = New Nicevision.BrireTro.CustomComboBox()
-        Me.CustomTextBox1 = New Nicevision.BrireTro.CustomTextBox()
+        Me.CustomNumericTextBox1 = New BrireTro.CustomNumericTextBox()
+        Me.CustomRadioButton1 = New BrireTro.CustomRadioButton()
+        Me.CustomCheckBox1 = New BrireTro.CustomCheckBox()
+        Me.CustomNumericUpDown1 = New BrireTro.CustomNumericUpDown()
+        Me.CustomDateTimePicker1 = New BrireTro.CustomDateTimePicker()
+        Me.CustomComboBox1 = New BrireTro.CustomComboBox()
+        Me.CustomTextBox1 = New BrireTro.CustomTextBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -35,7 +35,7 @@ Partial Class IsEnterToNextControl
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel()
-        Me.CustomCheckBox3 = New Nicevision.BrireTro.CustomCheckBox()
+        Me.CustomCheckBox3 = New BrireTro.CustomCheckBox()
         Me.GroupBox2.SuspendLayout()
         CType(Me.CustomNumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
@@ -247,12 +247,12 @@ Partial Class IsEnterToNextControl
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents linklblSampleProgram As System.Windows.Forms.LinkLabel
-    Friend WithEvents CustomNumericTextBox1 As Nicevision.BrireTro.CustomNumericTextBox
-    Friend WithEvents CustomRadioButton1 As Nicevision.BrireTro.CustomRadioButton
-    Friend WithEvents CustomCheckBox1 As Nicevision.BrireTro.CustomCheckBox
-    Friend WithEvents CustomNumericUpDown1 As Nicevision.BrireTro.CustomNumericUpDown
-    Friend WithEvents CustomDateTimePicker1 As Nicevision.BrireTro.CustomDateTimePicker
-    Friend WithEvents CustomComboBox1 As Nicevision.BrireTro.CustomComboBox
-    Friend WithEvents CustomTextBox1 As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents CustomCheckBox3 As Nicevision.BrireTro.CustomCheckBox
+    Friend WithEvents CustomNumericTextBox1 As BrireTro.CustomNumericTextBox
+    Friend WithEvents CustomRadioButton1 As BrireTro.CustomRadioButton
+    Friend WithEvents CustomCheckBox1 As BrireTro.CustomCheckBox
+    Friend WithEvents CustomNumericUpDown1 As BrireTro.CustomNumericUpDown
+    Friend WithEvents CustomDateTimePicker1 As BrireTro.CustomDateTimePicker
+    Friend WithEvents CustomComboBox1 As BrireTro.CustomComboBox
+    Friend WithEvents CustomTextBox1 As BrireTro.CustomTextBox
+    Friend WithEvents CustomCheckBox3 As BrireTro.CustomCheckBox
 End Class

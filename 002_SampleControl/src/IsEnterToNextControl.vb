@@ -59,9 +59,9 @@ Public Class IsEnterToNextControl
         Dim child As Control
         ' Only direct children of GroupBox2 are visited; the labels fail the type test.
         For Each child In Me.GroupBox2.Controls
-            If TypeOf child Is Nicevision.BrireTro.CustomInterface.IEnterToNextControl Then
+            If TypeOf child Is BrireTro.CustomInterface.IEnterToNextControl Then
                 DirectCast(child, _
-                           Nicevision.BrireTro.CustomInterface.IEnterToNextControl).IsEnterToNextControl = CustomCheckBox3.Checked
+                           BrireTro.CustomInterface.IEnterToNextControl).IsEnterToNextControl = CustomCheckBox3.Checked
             End If
         Next
     End Sub

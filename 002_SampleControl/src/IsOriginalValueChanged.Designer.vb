@@ -45,18 +45,18 @@ Partial Class IsOriginalValueChanged
         Me.btnIsOriginalValueChanged = New System.Windows.Forms.Button()
         Me.SetOriginalValue = New System.Windows.Forms.Button()
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel()
-        Me.CustomTextBox1 = New Renbeto.BrireTro.CustomTextBox()
-        Me.CustomComboBox1 = New Renbeto.BrireTro.CustomComboBox()
-        Me.CustomComboBox2 = New Renbeto.BrireTro.CustomComboBox()
-        Me.CustomComboBox3 = New Renbeto.BrireTro.CustomComboBox()
-        Me.CustomDateTimePicker1 = New Renbeto.BrireTro.CustomDateTimePicker()
-        Me.CustomDateTimePicker2 = New Renbeto.BrireTro.CustomDateTimePicker()
-        Me.CustomDateTimePicker3 = New Renbeto.BrireTro.CustomDateTimePicker()
-        Me.CustomNumericUpDown1 = New Renbeto.BrireTro.CustomNumericUpDown()
-        Me.CustomCheckBox1 = New Renbeto.BrireTro.CustomCheckBox()
-        Me.CustomRadioButton1 = New Renbeto.BrireTro.CustomRadioButton()
-        Me.CustomRadioButton2 = New Renbeto.BrireTro.CustomRadioButton()
-        Me.CustomNumericTextBox1 = New Renbeto.BrireTro.CustomNumericTextBox()
+        Me.CustomTextBox1 = New BrireTro.CustomTextBox()
+        Me.CustomComboBox1 = New BrireTro.CustomComboBox()
+        Me.CustomComboBox2 = New BrireTro.CustomComboBox()
+        Me.CustomComboBox3 = New BrireTro.CustomComboBox()
+        Me.CustomDateTimePicker1 = New BrireTro.CustomDateTimePicker()
+        Me.CustomDateTimePicker2 = New BrireTro.CustomDateTimePicker()
+        Me.CustomDateTimePicker3 = New BrireTro.CustomDateTimePicker()
+        Me.CustomNumericUpDown1 = New BrireTro.CustomNumericUpDown()
+        Me.CustomCheckBox1 = New BrireTro.CustomCheckBox()
+        Me.CustomRadioButton1 = New BrireTro.CustomRadioButton()
+        Me.CustomRadioButton2 = New BrireTro.CustomRadioButton()
+        Me.CustomNumericTextBox1 = New BrireTro.CustomNumericTextBox()
         Me.GroupBox1.SuspendLayout()
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.CustomNumericUpDown1, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -478,17 +478,17 @@ Partial Class IsOriginalValueChanged
     Friend WithEvents Column3 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column5 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents CustomNumericTextBox1 As Renbeto.BrireTro.CustomNumericTextBox
-    Friend WithEvents CustomRadioButton2 As Renbeto.BrireTro.CustomRadioButton
-    Friend WithEvents CustomRadioButton1 As Renbeto.BrireTro.CustomRadioButton
-    Friend WithEvents CustomCheckBox1 As Renbeto.BrireTro.CustomCheckBox
-    Friend WithEvents CustomNumericUpDown1 As Renbeto.BrireTro.CustomNumericUpDown
-    Friend WithEvents CustomDateTimePicker3 As Renbeto.BrireTro.CustomDateTimePicker
-    Friend WithEvents CustomDateTimePicker2 As Renbeto.BrireTro.CustomDateTimePicker
-    Friend WithEvents CustomDateTimePicker1 As Renbeto.BrireTro.CustomDateTimePicker
-    Friend WithEvents CustomComboBox3 As Renbeto.BrireTro.CustomComboBox
-    Friend WithEvents CustomComboBox2 As Renbeto.BrireTro.CustomComboBox
-    Friend WithEvents CustomComboBox1 As Renbeto.BrireTro.CustomComboBox
-    Friend WithEvents CustomTextBox1 As Renbeto.BrireTro.CustomTextBox
+    Friend WithEvents CustomNumericTextBox1 As BrireTro.CustomNumericTextBox
+    Friend WithEvents CustomRadioButton2 As BrireTro.CustomRadioButton
+    Friend WithEvents CustomRadioButton1 As BrireTro.CustomRadioButton
+    Friend WithEvents CustomCheckBox1 As BrireTro.CustomCheckBox
+    Friend WithEvents CustomNumericUpDown1 As BrireTro.CustomNumericUpDown
+    Friend WithEvents CustomDateTimePicker3 As BrireTro.CustomDateTimePicker
+    Friend WithEvents CustomDateTimePicker2 As BrireTro.CustomDateTimePicker
+    Friend WithEvents CustomDateTimePicker1 As BrireTro.CustomDateTimePicker
+    Friend WithEvents CustomComboBox3 As BrireTro.CustomComboBox
+    Friend WithEvents CustomComboBox2 As BrireTro.CustomComboBox
+    Friend WithEvents CustomComboBox1 As BrireTro.CustomComboBox
+    Friend WithEvents CustomTextBox1 As BrireTro.CustomTextBox
 
 End Class

@@ -1,8 +1,8 @@
 Imports System.Collections.Generic
 Imports System.Windows.Forms
 Imports Common.Constant
-Imports Renbeto.BrireTro
-Imports Renbeto.BrireTro.CustomInterface
+Imports BrireTro
+Imports BrireTro.CustomInterface
 
 Public Class IsOriginalValueChanged
 

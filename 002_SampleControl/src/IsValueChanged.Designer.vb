@@ -28,10 +28,10 @@ Partial Class IsValueChanged
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
-        Me.CustomTextBox1 = New Nicevision.BrireTro.CustomTextBox
-        Me.CustomTextBox2 = New Nicevision.BrireTro.CustomTextBox
-        Me.CustomTextBox3 = New Nicevision.BrireTro.CustomTextBox
-        Me.CustomTextBox4 = New Nicevision.BrireTro.CustomTextBox
+        Me.CustomTextBox1 = New BrireTro.CustomTextBox
+        Me.CustomTextBox2 = New BrireTro.CustomTextBox
+        Me.CustomTextBox3 = New BrireTro.CustomTextBox
+        Me.CustomTextBox4 = New BrireTro.CustomTextBox
         Me.GroupBox1.SuspendLayout()
         Me.GroupBox2.SuspendLayout()
         Me.SuspendLayout()
@@ -191,8 +191,8 @@ Partial Class IsValueChanged
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents CustomTextBox2 As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents CustomTextBox1 As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents CustomTextBox4 As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents CustomTextBox3 As Nicevision.BrireTro.CustomTextBox
+    Friend WithEvents CustomTextBox2 As BrireTro.CustomTextBox
+    Friend WithEvents CustomTextBox1 As BrireTro.CustomTextBox
+    Friend WithEvents CustomTextBox4 As BrireTro.CustomTextBox
+    Friend WithEvents CustomTextBox3 As BrireTro.CustomTextBox
 End Class

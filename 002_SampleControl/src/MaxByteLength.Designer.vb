@@ -28,8 +28,8 @@ Partial Class MaxByteLength
         Me.txtMaxLength = New System.Windows.Forms.NumericUpDown
         Me.Button1 = New System.Windows.Forms.Button
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel
-        Me.CustomTextBox1 = New Nicevision.BrireTro.CustomTextBox
-        Me.CustomComboBox1 = New Nicevision.BrireTro.CustomComboBox
+        Me.CustomTextBox1 = New BrireTro.CustomTextBox
+        Me.CustomComboBox1 = New BrireTro.CustomComboBox
         Me.GroupBox1.SuspendLayout()
         CType(Me.txtMaxByteLength, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.txtMaxLength, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -172,6 +172,6 @@ Partial Class MaxByteLength
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents linklblSampleProgram As System.Windows.Forms.LinkLabel
-    Friend WithEvents CustomComboBox1 As Nicevision.BrireTro.CustomComboBox
-    Friend WithEvents CustomTextBox1 As Nicevision.BrireTro.CustomTextBox
+    Friend WithEvents CustomComboBox1 As BrireTro.CustomComboBox
+    Friend WithEvents CustomTextBox1 As BrireTro.CustomTextBox
 End Class

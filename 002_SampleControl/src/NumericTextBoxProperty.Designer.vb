@@ -20,12 +20,12 @@ Partial Class NumericTextBoxProperty
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox
-        Me.CustomButton1 = New Nicevision.BrireTro.CustomButton
-        Me.cmbIsThousandsSeparator = New Nicevision.BrireTro.CustomComboBox
-        Me.txtMinimumValue = New Nicevision.BrireTro.CustomNumericTextBox
-        Me.txtMaximumValue = New Nicevision.BrireTro.CustomNumericTextBox
-        Me.txtDecimalPlaces = New Nicevision.BrireTro.CustomNumericTextBox
-        Me.txtColor = New Nicevision.BrireTro.CustomTextBox
+        Me.CustomButton1 = New BrireTro.CustomButton
+        Me.cmbIsThousandsSeparator = New BrireTro.CustomComboBox
+        Me.txtMinimumValue = New BrireTro.CustomNumericTextBox
+        Me.txtMaximumValue = New BrireTro.CustomNumericTextBox
+        Me.txtDecimalPlaces = New BrireTro.CustomNumericTextBox
+        Me.txtColor = New BrireTro.CustomTextBox
         Me.Button2 = New System.Windows.Forms.Button
         Me.Label5 = New System.Windows.Forms.Label
         Me.Label4 = New System.Windows.Forms.Label
@@ -35,7 +35,7 @@ Partial Class NumericTextBoxProperty
         Me.Label6 = New System.Windows.Forms.Label
         Me.lblHani1 = New System.Windows.Forms.Label
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel
-        Me.CustomNumericTextBox1 = New Nicevision.BrireTro.CustomNumericTextBox
+        Me.CustomNumericTextBox1 = New BrireTro.CustomNumericTextBox
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -252,12 +252,12 @@ Partial Class NumericTextBoxProperty
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents lblHani1 As System.Windows.Forms.Label
     Friend WithEvents linklblSampleProgram As System.Windows.Forms.LinkLabel
-    Friend WithEvents txtColor As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents CustomButton1 As Nicevision.BrireTro.CustomButton
-    Friend WithEvents cmbIsThousandsSeparator As Nicevision.BrireTro.CustomComboBox
-    Friend WithEvents txtMinimumValue As Nicevision.BrireTro.CustomNumericTextBox
-    Friend WithEvents txtMaximumValue As Nicevision.BrireTro.CustomNumericTextBox
-    Friend WithEvents txtDecimalPlaces As Nicevision.BrireTro.CustomNumericTextBox
-    Friend WithEvents CustomNumericTextBox1 As Nicevision.BrireTro.CustomNumericTextBox
+    Friend WithEvents txtColor As BrireTro.CustomTextBox
+    Friend WithEvents CustomButton1 As BrireTro.CustomButton
+    Friend WithEvents cmbIsThousandsSeparator As BrireTro.CustomComboBox
+    Friend WithEvents txtMinimumValue As BrireTro.CustomNumericTextBox
+    Friend WithEvents txtMaximumValue As BrireTro.CustomNumericTextBox
+    Friend WithEvents txtDecimalPlaces As BrireTro.CustomNumericTextBox
+    Friend WithEvents CustomNumericTextBox1 As BrireTro.CustomNumericTextBox
 
 End Class

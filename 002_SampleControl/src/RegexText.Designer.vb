@@ -27,10 +27,10 @@ Partial Class RegexText
         Me.lblDescription2 = New System.Windows.Forms.Label()
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.cboInputType = New Nicevision.BrireTro.CustomComboBox()
-        Me.CustomTextBox2 = New Nicevision.BrireTro.CustomTextBox()
-        Me.CustomTextBox1 = New Nicevision.BrireTro.CustomTextBox()
-        Me.CustomComboBox1 = New Nicevision.BrireTro.CustomComboBox()
+        Me.cboInputType = New BrireTro.CustomComboBox()
+        Me.CustomTextBox2 = New BrireTro.CustomTextBox()
+        Me.CustomTextBox1 = New BrireTro.CustomTextBox()
+        Me.CustomComboBox1 = New BrireTro.CustomComboBox()
         Me.GroupBox1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -180,8 +180,8 @@ Partial Class RegexText
     Friend WithEvents lblDescription2 As System.Windows.Forms.Label
     Friend WithEvents linklblSampleProgram As System.Windows.Forms.LinkLabel
     Friend WithEvents Label2 As System.Windows.Forms.Label
-    Friend WithEvents CustomComboBox1 As Nicevision.BrireTro.CustomComboBox
-    Friend WithEvents CustomTextBox1 As Nicevision.BrireTro.CustomTextBox
-    Friend WithEvents cboInputType As Nicevision.BrireTro.CustomComboBox
-    Friend WithEvents CustomTextBox2 As Nicevision.BrireTro.CustomTextBox
+    Friend WithEvents CustomComboBox1 As BrireTro.CustomComboBox
+    Friend WithEvents CustomTextBox1 As BrireTro.CustomTextBox
+    Friend WithEvents cboInputType As BrireTro.CustomComboBox
+    Friend WithEvents CustomTextBox2 As BrireTro.CustomTextBox
 End Class

@@ -1,7 +1,7 @@
 Option Explicit On
 Option Strict On
 Imports Common
-Imports Nicevision.BrireTro
+Imports BrireTro
 
 Public Class RegexText
 

@@ -30,7 +30,7 @@ Partial Class VisibleTabPage
         Me.cmdPageInsert = New System.Windows.Forms.Button()
         Me.Label5 = New System.Windows.Forms.Label()
         Me.linklblSampleProgram = New System.Windows.Forms.LinkLabel()
-        Me.CustomTabControl1 = New Nicevision.BrireTro.CustomTabControl()
+        Me.CustomTabControl1 = New BrireTro.CustomTabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TabPage2 = New System.Windows.Forms.TabPage()
@@ -269,7 +269,7 @@ Partial Class VisibleTabPage
     Friend WithEvents cmdPageInsert As System.Windows.Forms.Button
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents linklblSampleProgram As System.Windows.Forms.LinkLabel
-    Friend WithEvents CustomTabControl1 As Nicevision.BrireTro.CustomTabControl
+    Friend WithEvents CustomTabControl1 As BrireTro.CustomTabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage

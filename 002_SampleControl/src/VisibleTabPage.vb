@@ -2,7 +2,7 @@ Option Explicit On
 
 Imports System
 Imports Common.Constant
-Imports Nicevision.BrireTro
+Imports BrireTro
 
 ''' <summary>
 ''' Demo form for CustomTabControl.VisibleTabPage. Button1, Button3 and Button5 hide TabPage1 to
