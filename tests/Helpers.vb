@@ -68,7 +68,7 @@ Public Module Helpers
 
     ''' <summary>Paints the control through its own OnPaint onto a bitmap.</summary>
     Public Function Paint(ctrl As Control) As Bitmap
-        Dim bmp As New Bitmap(ctrl.Width, ctrl.Height)
+        Dim bmp As New Bitmap(ctrl.ClientSize.Width, ctrl.ClientSize.Height)
         Using g As Graphics = Graphics.FromImage(bmp)
             CallProtected(ctrl, "OnPaint", New PaintEventArgs(g, ctrl.ClientRectangle))
         End Using

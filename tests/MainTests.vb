@@ -16,6 +16,7 @@ Public Class MainTests
                 Dim child As Form = menu.MdiChildren(before)
                 Assert.Equal("SampleControl." & item.Text & "Sample", child.GetType().FullName)
                 Assert.Same(menu, child.MdiParent)
+                Assert.Equal(item.Text, Find(Of Label)(child, "lblTitle").Text)
             Next
         End Using
     End Sub

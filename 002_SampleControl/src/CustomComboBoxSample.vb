@@ -124,7 +124,7 @@ Public Class CustomComboBoxSample
 
     Private Sub linkOriginalValue_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
 
-        Dim dialog As RegexText = New RegexText()
+        Dim dialog As IsOriginalValueChanged = New IsOriginalValueChanged()
 
         Try
             dialog.ShowDialog()

@@ -86,8 +86,8 @@ Public Class CustomNumericTextBoxSample
     End Sub
 
     Private Sub linkDecimalPlaces_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkDecimalPlaces.LinkClicked
-        ' The DecimalPlaces, MaximumValue, MinimumValue, IsThousandsSeparator, MinusForeColor,
-        ' Value and OriginalValue links all open this same NumericTextBoxProperty dialog.
+        ' The DecimalPlaces, MaximumValue, MinimumValue, IsThousandsSeparator, MinusForeColor
+        ' and Value links all open this same NumericTextBoxProperty dialog.
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
@@ -146,7 +146,7 @@ Public Class CustomNumericTextBoxSample
     End Sub
 
     Private Sub linkOriginalValue_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
-        Dim pop As New NumericTextBoxProperty
+        Dim pop As New IsOriginalValueChanged
         Try
             pop.ShowDialog()
         Catch ex As Exception

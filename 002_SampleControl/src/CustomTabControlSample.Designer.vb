@@ -50,7 +50,7 @@ Partial Class CustomTabControlSample
         Me.Controls.Add(Me.lblVisiblePage)
         Me.Controls.Add(Me.linkVisiblePage)
         Me.Name = "CustomTabControlSample"
-        Me.Text = "CustomButtonSample"
+        Me.Text = "CustomTabControlSample"
         Me.Controls.SetChildIndex(Me.lblTitle, 0)
         Me.Controls.SetChildIndex(Me.lblDescription, 0)
         Me.Controls.SetChildIndex(Me.linkVisiblePage, 0)

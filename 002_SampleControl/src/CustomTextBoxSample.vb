@@ -93,7 +93,7 @@ Public Class CustomTextBoxSample
     End Sub
 
     Private Sub linkOriginalValue_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
-        Dim form As RegexText = New RegexText
+        Dim form As IsOriginalValueChanged = New IsOriginalValueChanged
         Try
             form.ShowDialog()
         Catch ex As Exception

@@ -269,7 +269,7 @@ Public Class CustomComboBox
                 Case InputModeType.HanAlpha
                     modeRegex = "[A-Za-z]"
                 Case InputModeType.ZenAlphaNum
-                    modeRegex = "[A-Za-z]|[０-９]"
+                    modeRegex = "[Ａ-ｚ]|[０-９]"
                 Case InputModeType.HanAlphaNum
                     modeRegex = "[A-Za-z]|[0-9]"
             End Select
@@ -472,10 +472,10 @@ Public Class CustomComboBox
                 clipText = Tool.GetNarrowString(clipText)
             Case InputModeType.Zen
                 'between 全角
-                clipText = Tool.GetMatchRegexString(clipText, InputModeRegex)
+                clipText = Tool.GetWideString(clipText)
             Case Else
                 'between 規定値
-                clipText = Tool.GetWideString(clipText)
+                clipText = Tool.GetMatchRegexString(clipText, InputModeRegex)
         End Select
 
         '最大バイト数がある場合

@@ -41,7 +41,9 @@ Imports System.Windows.Forms
             ' The stored full index is turned back into a visible index by subtracting one for
             ' each hidden page at or before it. With A,B,C,D, hiding B stores 1 and then hiding C
             ' stores 2. Showing B inserts it at 1, giving A,B,D.
-            For Each hidePage As TabPage In _hidePages.Keys
+            ' The pages are taken from the highest stored index down, so each one below lastIndex
+            ' is still counted after lastIndex has moved down.
+            For Each hidePage As TabPage In _hidePages.Keys.OrderByDescending(Function(p) _hidePages(p))
                 If _hidePages(hidePage) <= lastIndex Then
                     lastIndex -= 1
                 End If
@@ -66,7 +68,9 @@ Imports System.Windows.Forms
 
             ' The visible index is turned into a full index by adding one for each hidden page at
             ' or before it. This is the reverse of the adjustment in PageShow.
-            For Each hidePage As TabPage In _hidePages.Keys
+            ' The pages are taken from the lowest stored index up, so that each one counted can
+            ' move lastIndex past the next.
+            For Each hidePage As TabPage In _hidePages.Keys.OrderBy(Function(p) _hidePages(p))
                 If _hidePages(hidePage) <= lastIndex Then
                     lastIndex += 1
                 End If

@@ -227,7 +227,7 @@ Public Class CustomTextBox
                 Case InputModeType.HanAlpha
                     regexText = "[A-Za-z]"
                 Case InputModeType.ZenAlphaNum
-                    regexText = "[A-Za-z]|[０-９]"
+                    regexText = "[Ａ-ｚ]|[０-９]"
                 Case InputModeType.HanAlphaNum
                     regexText = "[A-Za-z]|[0-9]"
             End Select
