@@ -9,7 +9,7 @@ Public Class BrireTroTests
     Public Sub ToolHelpersOnMixedWidthText()
         Assert.True(Tool.IsBelowMaxByteLength("aあ", 3))
         Assert.False(Tool.IsBelowMaxByteLength("aあ", 2))
-        Assert.Equal("ab", Tool.GetMaxByteString("aあb", 2))
+        Assert.Equal("a", Tool.GetMaxByteString("aあb", 2))
         Assert.Equal("aあb", Tool.GetMaxByteString("aあb", 4))
         Assert.True(Tool.IsNarrow("aｱ1"))
         Assert.False(Tool.IsNarrow("aあ"))
@@ -61,6 +61,22 @@ Public Class BrireTroTests
             Next
             Assert.Equal("99999", box.Text)
             Dim validating As New System.ComponentModel.CancelEventArgs
+            CallProtected(box, "OnValidating", validating)
+            Assert.True(validating.Cancel)
+            Assert.Equal("5.000", box.Text)
+            ' a number too long for Decimal is read as 0 on Leave
+            CallProtected(box, "OnEnter", EventArgs.Empty)
+            box.SelectAll()
+            For Each c As Char In New String("9"c, 30)
+                TypeChar(box, c)
+            Next
+            CallProtected(box, "OnLeave", EventArgs.Empty)
+            Assert.Equal("0", box.Text)
+            ' the text from entry is put back even when a raised minimum leaves it out of range
+            box.Value = 5D
+            box.MinimumValue = 10D
+            CallProtected(box, "OnEnter", EventArgs.Empty)
+            validating = New System.ComponentModel.CancelEventArgs
             CallProtected(box, "OnValidating", validating)
             Assert.True(validating.Cancel)
             Assert.Equal("5.000", box.Text)
@@ -169,12 +185,13 @@ Public Class BrireTroTests
             f.Show()
             For Each c As Control In painted.Concat({combo})
                 Dim colours = DirectCast(c, CustomInterface.IDisabledChangeColor)
+                ' as in designer code, Enabled is set before the flag
+                If c IsNot combo Then c.Enabled = False
                 colours.IsDisabledChangeColor = True
                 colours.DisabledBackColor = Color.LightPink
                 colours.DisabledForeColor = Color.Navy
             Next
             For Each c As Control In painted
-                c.Enabled = False
                 Dim bmp = Paint(c)
                 Assert.Equal(Color.LightPink.ToArgb(), bmp.GetPixel(bmp.Width - 3, bmp.Height - 3).ToArgb())
                 c.Enabled = True

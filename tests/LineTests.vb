@@ -34,6 +34,17 @@ Public Class LineTests
             line.Direction = DirectionType.Vertical
             Assert.Equal(New Size(6, 120), line.Size)
         End Using
+        ' designer order: colour, then style on a one-pixel line
+        Using thin As New Line
+            thin.LineColor = Color.Red
+            thin.LineStyle = LineStyleType.Ridge
+            Assert.Equal(New Size(2, 20), thin.Size)
+            Assert.Equal(Color.Red, thin.LineColor)
+            Using bmp As New Bitmap(2, 20), g As Graphics = Graphics.FromImage(bmp)
+                CallProtected(thin, "OnPaint", New PaintEventArgs(g, thin.ClientRectangle))
+                g.FillRectangle(Brushes.Blue, 0, 0, 1, 1)
+            End Using
+        End Using
     End Sub
 
 End Class

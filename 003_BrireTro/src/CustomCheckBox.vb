@@ -244,9 +244,9 @@ Public Class CustomCheckBox
             Me._SaveBackColor = Me.BackColor
             Me._SaveForeColor = Me.ForeColor
             Me.BackColor = nullColor '背景色を既定に戻す
-        Else
+        ElseIf Not Me._SaveBackColor.IsEmpty Then
             ' If enabling comes with no earlier disable, the saved fields are still empty, and
-            ' both colours return to their inherited values.
+            ' the colours are left as they are.
             Me.BackColor = Me._SaveBackColor
             Me.ForeColor = Me._SaveForeColor
         End If
@@ -277,7 +277,9 @@ Public Class CustomCheckBox
         If Me.Appearance <> System.Windows.Forms.Appearance.Button AndAlso Me.Enabled = False AndAlso Me._IsDisabledChangeColor Then
 
             'バックグラウンドを塗りつぶす
-            pevent.Graphics.FillRectangle(New System.Drawing.SolidBrush(Me.DisabledBackColor), Me.ClientRectangle)
+            Using backBrush As New System.Drawing.SolidBrush(Me.DisabledBackColor)
+                pevent.Graphics.FillRectangle(backBrush, Me.ClientRectangle)
+            End Using
 
             'チェックボックスの位置計算
             Dim cbrect As System.Drawing.Rectangle
@@ -338,7 +340,10 @@ Public Class CustomCheckBox
             End If
 
             txtbrush = New System.Drawing.SolidBrush(Me.DisabledForeColor)
-            pevent.Graphics.DrawString(Me.Text, Me.Font, txtbrush, txtrect, New System.Drawing.StringFormat())
+            Using txtformat As New System.Drawing.StringFormat()
+                pevent.Graphics.DrawString(Me.Text, Me.Font, txtbrush, txtrect, txtformat)
+            End Using
+            txtbrush.Dispose()
 
         End If
 

@@ -103,11 +103,10 @@ Public Class CustomComboBox
             Return _IsDisabledChangeColor
         End Get
         Set(ByVal value As Boolean)
-            ' Writes made while the control is disabled are ignored, so the flag cannot change
-            ' between a disable and the re-enable that OnBeforeEnabledChanged pairs with it.
-            If Me.Enabled Then
-                _IsDisabledChangeColor = value
-            End If
+            ' A write made while the control is disabled is kept; the colours are saved on every
+            ' disable whatever the flag, so the re-enable that OnBeforeEnabledChanged pairs with
+            ' it still restores them.
+            _IsDisabledChangeColor = value
         End Set
     End Property
     Private _IsDisabledChangeColor As Boolean = False
@@ -265,11 +264,11 @@ Public Class CustomComboBox
                 Case InputModeType.Hiragana
                     modeRegex = "[ぁ-ん]"
                 Case InputModeType.ZenAlpha
-                    modeRegex = "[Ａ-ｚ]"
+                    modeRegex = "[Ａ-Ｚａ-ｚ]"
                 Case InputModeType.HanAlpha
                     modeRegex = "[A-Za-z]"
                 Case InputModeType.ZenAlphaNum
-                    modeRegex = "[Ａ-ｚ]|[０-９]"
+                    modeRegex = "[Ａ-Ｚａ-ｚ]|[０-９]"
                 Case InputModeType.HanAlphaNum
                     modeRegex = "[A-Za-z]|[0-9]"
             End Select
@@ -430,11 +429,11 @@ Public Class CustomComboBox
         '無効になる場合は現在の色を保持し、有効になる場合は保持した色に戻す
         If Not isEnabled Then
             ' The current colours must be saved before the disabled colours overwrite them. An
-            ' enable that does not follow a disable restores the fields' initial empty Color
-            ' values.
+            ' enable that does not follow a disable finds the fields still empty and leaves the
+            ' colours as they are.
             _BeforeEnabledBackColor = Me.BackColor
             _BeforeEnabledForeColor = Me.ForeColor
-        Else
+        ElseIf Not _BeforeEnabledBackColor.IsEmpty Then
             Me.BackColor = _BeforeEnabledBackColor
             Me.ForeColor = _BeforeEnabledForeColor
         End If

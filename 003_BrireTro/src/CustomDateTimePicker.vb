@@ -54,11 +54,13 @@ Public Class CustomDateTimePicker
             Return _IsDisabledChangeColor
         End Get
         Set(ByVal value As Boolean)
-            ' Writes made while the control is disabled are ignored, so the UserPaint setting
-            ' chosen in OnEnabledChanged stays consistent with the flag until the control is
-            ' re-enabled.
-            If Me.Enabled Then
-                _IsDisabledChangeColor = value
+            ' A write made while the control is disabled (the designer sets Enabled first) also
+            ' switches the UserPaint setting that OnEnabledChanged chose, so it stays consistent
+            ' with the flag.
+            _IsDisabledChangeColor = value
+            If Not Me.Enabled Then
+                Me.SetStyle(ControlStyles.UserPaint, value)
+                Me.Invalidate()
             End If
         End Set
     End Property
@@ -221,6 +223,8 @@ Public Class CustomDateTimePicker
                 'チェックボックスが表示不可、または表示可能でチェック状態の場合テキストを表示する
                 e.Graphics.DrawString(Me.Text, Me.Font, sbrushTxt, 0, 2)
             End If
+            sbrushTxt.Dispose()
+            sbrushBack.Dispose()
 
         End If
     End Sub

@@ -79,8 +79,10 @@ Public Class CustomNumericTextBox
             Return _IsDisabledChangeColor
         End Get
         Set(ByVal value As Boolean)
-            If Enabled Then
-                _IsDisabledChangeColor = value
+            _IsDisabledChangeColor = value
+            If Not Enabled Then
+                Me.SetStyle(ControlStyles.UserPaint, value)
+                Me.Invalidate()
             End If
         End Set
     End Property
@@ -360,6 +362,7 @@ Public Class CustomNumericTextBox
         If e.KeyCode = Keys.Enter AndAlso _IsEnterToNextControl Then
             '複数行入力できる場合はキャンセル
             If Me.Multiline Then
+                MyBase.OnKeyDown(e)
                 Return
             End If
             Dim Forward As Boolean = Not (e.Modifiers = Keys.Shift)
@@ -433,6 +436,9 @@ Public Class CustomNumericTextBox
             End Select
             e.Graphics.FillRectangle(backBrush, Me.ClientRectangle)
             e.Graphics.DrawString(Text, Me.Font, foreBrush, New Rectangle(-1, 2, Me.Width, Me.Height), stringFormat)
+            foreBrush.Dispose()
+            backBrush.Dispose()
+            stringFormat.Dispose()
         End If
     End Sub
 
@@ -473,7 +479,9 @@ Public Class CustomNumericTextBox
     ''' <summary>
     ''' Typed text never goes through the Text setter, so this is where the range is enforced
     ''' for keyboard input. Out of range, the text from focus entry is put back and Cancel keeps
-    ''' focus here. Reading Value also writes "0" into empty text.
+    ''' focus here. That text may itself be out of range (for instance "0" after MinimumValue was
+    ''' raised), so it is written through MyBase.Text, past the Text setter's range check.
+    ''' Reading Value also writes "0" into empty text.
     ''' </summary>
     Protected Overrides Sub OnValidating(ByVal e As System.ComponentModel.CancelEventArgs)
         MyBase.OnValidating(e)
@@ -481,7 +489,8 @@ Public Class CustomNumericTextBox
         '編集前に戻す
         Dim val As Decimal = Me.Value
         If val > _MaximumValue OrElse val < _MinimumValue Then
-            Me.Text = _BeforeEditValue
+            MyBase.Text = _BeforeEditValue
+            FormatText()
             e.Cancel = True
         End If
 
@@ -506,8 +515,8 @@ Public Class CustomNumericTextBox
             Return
         End If
 
-        Dim dblValue As Double
-        If Not Double.TryParse(MyBase.Text, dblValue) Then
+        Dim decValue As Decimal
+        If Not Decimal.TryParse(MyBase.Text, decValue) Then
             MyBase.Text = "0"
             Return
         End If

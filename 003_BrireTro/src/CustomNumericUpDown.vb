@@ -58,11 +58,12 @@ Imports BrireTro.CustomInterface
                 Return _IsDisabledChangeColor
             End Get
             Set(ByVal value As Boolean)
-                ' While the control is disabled, assignments are ignored, so the flag cannot
-                ' change partway through a disabled period. OnEnabledChanged reads the flag to
-                ' choose the paint style, so set it before setting Enabled to False.
-                If Me.Enabled = True Then
-                    _IsDisabledChangeColor = value
+                ' OnEnabledChanged reads the flag to choose the paint style, so a value set while
+                ' the control is disabled switches the style here as well.
+                _IsDisabledChangeColor = value
+                If Me.Enabled = False Then
+                    Me.SetStyle(ControlStyles.UserPaint, value)
+                    Me.Invalidate()
                 End If
             End Set
         End Property
@@ -172,18 +173,20 @@ Imports BrireTro.CustomInterface
                 ' client area gives a 118x18 fill at (1,1).
                 Dim r As Rectangle = New Rectangle(Me.ClientRectangle.X + 1, Me.ClientRectangle.Y + 1, Me.ClientRectangle.Width - 2, Me.ClientRectangle.Height - 2)
                 g.FillRectangle(b, r)
+                b.Dispose()
 
                 '背景色の描画
                 b = New SolidBrush(Me.DisabledBackColor)
                 ' Twenty pixels are kept free for the spin buttons: on the right normally, and on
                 ' the left in right-to-left layout. A 120-wide control gets a 100-wide fill
-                ' starting at x=2.
+                ' starting at x=2, or in right-to-left layout a fill from x=20 to x=118.
                 If Me.RightToLeft = System.Windows.Forms.RightToLeft.Yes Then
-                    r = New Rectangle(Me.ClientRectangle.X + 20, Me.ClientRectangle.Y + 2, Me.ClientRectangle.Width - 2, Me.ClientRectangle.Height - 4)
+                    r = New Rectangle(Me.ClientRectangle.X + 20, Me.ClientRectangle.Y + 2, Me.ClientRectangle.Width - 22, Me.ClientRectangle.Height - 4)
                 Else
                     r = New Rectangle(Me.ClientRectangle.X + 2, Me.ClientRectangle.Y + 2, Me.ClientRectangle.Width - 20, Me.ClientRectangle.Height - 4)
                 End If
                 g.FillRectangle(b, r)
+                b.Dispose()
 
                 '文字色の描画
                 b = New SolidBrush(Me.DisabledForeColor)
@@ -195,12 +198,18 @@ Imports BrireTro.CustomInterface
                     r = New Rectangle(Me.ClientRectangle.X + 1, Me.ClientRectangle.Y + 3, Me.ClientRectangle.Width - 20, Me.ClientRectangle.Height - 4)
                 End If
                 g.DrawString(MyBase.Text, MyBase.Font, b, r, sf)
+                b.Dispose()
 
                 'ボーダー部描画
                 b = New SolidBrush(SystemColors.ControlDark)
                 ' The border is drawn last so that neither fill covers it.
                 r = Me.ClientRectangle
-                g.DrawRectangle(New Pen(b), Rectangle.Ceiling(Me.ClientRectangle))
+                Dim p As New Pen(b)
+                g.DrawRectangle(p, Rectangle.Ceiling(Me.ClientRectangle))
+                p.Dispose()
+                b.Dispose()
+                sf.Dispose()
+                g.Dispose()
             End If
         End Sub
 
@@ -340,6 +349,9 @@ Imports BrireTro.CustomInterface
                 ' is hidden while the custom colours are in use. It is shown again in every other
                 ' state.
                 e.Graphics.DrawString(MyBase.Text, MyBase.Font, fBrush, rect, strFormat)
+                fBrush.Dispose()
+                bBrush.Dispose()
+                strFormat.Dispose()
 
                 'ワークを見えなくする
                 tb.Visible = False

@@ -197,7 +197,9 @@ Imports BrireTro.CustomInterface
                 _beforeBackColor = Me.BackColor
                 _beforeForeColor = Me.ForeColor
                 Me.BackColor = Nothing
-            Else
+            ElseIf Not _beforeBackColor.IsEmpty Then
+                ' Colours are put back only once a disable has saved them; a control created
+                ' disabled keeps the colours it was given.
                 Me.BackColor = _beforeBackColor
                 Me.ForeColor = _beforeForeColor
             End If
@@ -221,7 +223,9 @@ Imports BrireTro.CustomInterface
                 _IsDisabledChangeColor Then
 
                 '全体塗りつぶし
-                pevent.Graphics.FillRectangle(New SolidBrush(Me.DisabledBackColor), Me.ClientRectangle)
+                Using backBrush As New SolidBrush(Me.DisabledBackColor)
+                    pevent.Graphics.FillRectangle(backBrush, Me.ClientRectangle)
+                End Using
 
                 ' r1 holds the text and r2 is the 16x16 box for the check glyph. For a left check
                 ' at width 100, the text starts at x=16 and the glyph at (-3,-1). For a right
@@ -263,17 +267,24 @@ Imports BrireTro.CustomInterface
                     Dim wingdings2 As Font = New Font("Wingdings 2", 13)
                     Dim textBrush As SolidBrush = New SolidBrush(SystemColors.ControlDark)
                     pevent.Graphics.DrawString("8", wingdings2, textBrush, r2)
+                    wingdings2.Dispose()
+                    textBrush.Dispose()
                 Else
                     Dim wingdings2 As Font = New Font("Wingdings 2", 12)
                     Dim textBrush As SolidBrush = New SolidBrush(SystemColors.ControlDark)
                     pevent.Graphics.DrawString(ChrW(&H81), wingdings2, textBrush, r2)
+                    wingdings2.Dispose()
+                    textBrush.Dispose()
                 End If
 
                 '色の作成
                 Dim fBrush As SolidBrush = New SolidBrush(Me.DisabledForeColor)
 
                 ' Only the label text uses DisabledForeColor.
-                pevent.Graphics.DrawString(Me.Text, Me.Font, fBrush, r1, New StringFormat)
+                Using textFormat As New StringFormat
+                    pevent.Graphics.DrawString(Me.Text, Me.Font, fBrush, r1, textFormat)
+                End Using
+                fBrush.Dispose()
 
             End If
         End Sub

@@ -76,11 +76,12 @@ Public Class CustomTextBox
             Return _IsDisabledChangeColor
         End Get
         Set(ByVal value As Boolean)
-            ' A value set while the control is disabled is dropped. UserPaint is only switched
-            ' in OnEnabledChanged, so the flag has to be settled before the control is
-            ' disabled.
-            If Enabled Then
-                _IsDisabledChangeColor = value
+            ' UserPaint is switched in OnEnabledChanged, so a value set while the control is
+            ' disabled switches it here as well.
+            _IsDisabledChangeColor = value
+            If Not Enabled Then
+                Me.SetStyle(ControlStyles.UserPaint, value)
+                Me.Invalidate()
             End If
         End Set
     End Property
@@ -223,11 +224,11 @@ Public Class CustomTextBox
                 Case InputModeType.Hiragana
                     regexText = "\p{IsHiragana}"
                 Case InputModeType.ZenAlpha
-                    regexText = "[Ａ-ｚ]"
+                    regexText = "[Ａ-Ｚａ-ｚ]"
                 Case InputModeType.HanAlpha
                     regexText = "[A-Za-z]"
                 Case InputModeType.ZenAlphaNum
-                    regexText = "[Ａ-ｚ]|[０-９]"
+                    regexText = "[Ａ-Ｚａ-ｚ]|[０-９]"
                 Case InputModeType.HanAlphaNum
                     regexText = "[A-Za-z]|[0-9]"
             End Select
@@ -267,8 +268,8 @@ Public Class CustomTextBox
         If e.KeyCode = Keys.Enter AndAlso _IsEnterToNextControl Then
             '複数行入力できる場合はキャンセル
             If Me.Multiline Then
-                ' Returning here also skips MyBase.OnKeyDown, so no KeyDown event is raised
-                ' for Enter in a multiline box.
+                ' The KeyDown event is still raised for Enter in a multiline box.
+                MyBase.OnKeyDown(e)
                 Return
             End If
             ' Only Shift on its own goes backwards; Ctrl+Shift+Enter still goes forwards.
@@ -379,6 +380,9 @@ Public Class CustomTextBox
             ' DisabledBackColor shows behind it.
             e.Graphics.FillRectangle(backBrush, Me.ClientRectangle)
             e.Graphics.DrawString(Text, Me.Font, foreBrush, New Rectangle(-1, 2, Me.Width, Me.Height), stringFormat)
+            foreBrush.Dispose()
+            backBrush.Dispose()
+            stringFormat.Dispose()
         End If
     End Sub
 

@@ -106,10 +106,16 @@ Partial Public Class Line
             If Me._LineStyle = LineStyleType.Groove OrElse _
                     Me._LineStyle = LineStyleType.Ridge Then
                 If Me._LineWidth < 2 Then
-                    Me._LineColor = Color.White
+                    ' A colour already chosen (the designer sets LineColor before LineStyle) is kept.
+                    If Me._LineColor = Color.Black Then
+                        Me._LineColor = Color.White
+                    End If
                     Me._LineWidth = 2
                 End If
             End If
+
+            ' A width raised above sets the control's thickness, as the LineWidth setter does.
+            Me.Size = Me.GetClientSize(Me.Size)
 
             '再描画
             Me.Refresh()
@@ -242,53 +248,51 @@ Partial Public Class Line
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
 
-        Using g As Graphics = e.Graphics
-            ' LineStyleType starts at 1, so a value of 0 or any unlisted value matches no case and
-            ' nothing is drawn.
-            Select Case Me._LineStyle
-                Case LineStyleType.Solid
-                    '単線
-                    Me.DrawSingleLine(DashStyle.Solid)
+        ' LineStyleType starts at 1, so a value of 0 or any unlisted value matches no case and
+        ' nothing is drawn.
+        Select Case Me._LineStyle
+            Case LineStyleType.Solid
+                '単線
+                Me.DrawSingleLine(DashStyle.Solid)
 
-                Case LineStyleType.Double
-                    '二重線
-                    Me.DrawDoubleLine()
+            Case LineStyleType.Double
+                '二重線
+                Me.DrawDoubleLine()
 
-                Case LineStyleType.Dash
-                    'ダッシュ線1
-                    Me.DrawSingleLine(DashStyle.Dash)
+            Case LineStyleType.Dash
+                'ダッシュ線1
+                Me.DrawSingleLine(DashStyle.Dash)
 
-                Case LineStyleType.DashDot
-                    'ダッシュ線2
-                    Me.DrawSingleLine(DashStyle.DashDot)
+            Case LineStyleType.DashDot
+                'ダッシュ線2
+                Me.DrawSingleLine(DashStyle.DashDot)
 
-                Case LineStyleType.DashDotDot
-                    'ダッシュ線3
-                    Me.DrawSingleLine(DashStyle.DashDotDot)
+            Case LineStyleType.DashDotDot
+                'ダッシュ線3
+                Me.DrawSingleLine(DashStyle.DashDotDot)
 
-                Case LineStyleType.Dot
-                    'ダッシュ線4
-                    Me.DrawSingleLine(DashStyle.Dot)
+            Case LineStyleType.Dot
+                'ダッシュ線4
+                Me.DrawSingleLine(DashStyle.Dot)
 
-                    Exit Select
+                Exit Select
 
-                ' Ridge draws the darkened colour on the top or left stripe and LineColor on the
-                ' bottom or right stripe. Groove below uses the opposite order.
-                Case LineStyleType.Ridge
-                    '立体・盛り上がり
-                    Dim darkColor As Color = Me.GetDarkColor(Me._LineColor)
-                    Me.DrawShadowLine(darkColor, Me._LineColor)
+            ' Ridge draws the darkened colour on the top or left stripe and LineColor on the
+            ' bottom or right stripe. Groove below uses the opposite order.
+            Case LineStyleType.Ridge
+                '立体・盛り上がり
+                Dim darkColor As Color = Me.GetDarkColor(Me._LineColor)
+                Me.DrawShadowLine(darkColor, Me._LineColor)
 
-                Case LineStyleType.Groove
-                    '立体・落ち込み
-                    Dim darkColor As Color = Me.GetDarkColor(Me._LineColor)
-                    Me.DrawShadowLine(Me._LineColor, darkColor)
+            Case LineStyleType.Groove
+                '立体・落ち込み
+                Dim darkColor As Color = Me.GetDarkColor(Me._LineColor)
+                Me.DrawShadowLine(Me._LineColor, darkColor)
 
-                Case LineStyleType.Gradation
-                    'グラデーション
-                    Me.DrawGradationLine()
-            End Select
-        End Using
+            Case LineStyleType.Gradation
+                'グラデーション
+                Me.DrawGradationLine()
+        End Select
     End Sub
 
     ''' <summary>

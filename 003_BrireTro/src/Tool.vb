@@ -136,9 +136,8 @@ Public Class Tool
 
         '文字ごとのバイト数をはかる
         For Each bufChar In target
-            ' Each character is measured alone. One that no longer fits the remaining budget is
-            ' skipped, but a later narrower one can still be taken. E.g. "aあb" with 2 bytes gives
-            ' "ab".
+            ' Each character is measured alone. The string is cut at the first one that no longer
+            ' fits the remaining budget. E.g. "aあb" with 2 bytes gives "a".
             arrBytOriString = SjisEnc.GetBytes(CStr(bufChar))
 
             '元の文字列バイト数が目標値以下の場合
@@ -149,6 +148,8 @@ Public Class Tool
 
                 '目標バイト数から元の文字列バイト数を減算
                 byteLength = byteLength - arrBytOriString.Length
+            Else
+                Exit For
             End If
 
         Next
