@@ -49,6 +49,7 @@ Public Class CustomButtonSample
         Dim ButtonOnClickSample As New ButtonOnClick
         Try
             ButtonOnClickSample.ShowDialog()
+            ButtonOnClickSample.Dispose()
         Catch ex As Exception
             ButtonOnClickSample.Dispose()
         End Try

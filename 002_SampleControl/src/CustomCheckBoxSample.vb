@@ -57,6 +57,7 @@ Public Class CustomCheckBoxSample
             ' ShowDialog blocks until the sample is closed, so this form cannot open a second
             ' sample at the same time.
             DisabledChangeColorSample.ShowDialog()
+            DisabledChangeColorSample.Dispose()
         Catch ex As Exception
             DisabledChangeColorSample.Dispose()
         End Try
@@ -67,6 +68,7 @@ Public Class CustomCheckBoxSample
         Dim IsEnterToNextControlSample As New IsEnterToNextControl
         Try
             IsEnterToNextControlSample.ShowDialog()
+            IsEnterToNextControlSample.Dispose()
         Catch ex As Exception
             IsEnterToNextControlSample.Dispose()
         End Try
@@ -80,6 +82,7 @@ Public Class CustomCheckBoxSample
         Dim IsOriginalValueChangedSample As New IsOriginalValueChanged
         Try
             IsOriginalValueChangedSample.ShowDialog()
+            IsOriginalValueChangedSample.Dispose()
         Catch ex As Exception
             IsOriginalValueChangedSample.Dispose()
         End Try
@@ -96,6 +99,7 @@ Public Class CustomCheckBoxSample
         Dim IsOriginalValueChangedSample As New IsOriginalValueChanged
         Try
             IsOriginalValueChangedSample.ShowDialog()
+            IsOriginalValueChangedSample.Dispose()
         Catch ex As Exception
             IsOriginalValueChangedSample.Dispose()
         End Try

@@ -62,9 +62,10 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
-            ' Dispose runs only when ShowDialog throws, and the exception is swallowed, so a
-            ' failure closes nothing else and shows no error.
+            ' When ShowDialog throws, the exception is swallowed, so a failure closes nothing
+            ' else and shows no error.
             dialog.Dispose()
         End Try
 
@@ -76,6 +77,7 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
             dialog.Dispose()
         End Try
@@ -92,6 +94,7 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
             dialog.Dispose()
         End Try
@@ -104,6 +107,7 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
             dialog.Dispose()
         End Try
@@ -116,6 +120,7 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
             dialog.Dispose()
         End Try
@@ -128,6 +133,7 @@ Public Class CustomComboBoxSample
 
         Try
             dialog.ShowDialog()
+            dialog.Dispose()
         Catch ex As Exception
             dialog.Dispose()
         End Try

@@ -65,6 +65,7 @@ Public Class CustomDateTimePickerSample
             ' ShowDialog blocks until the dialog closes, so only one demonstration is open at a
             ' time.
             form.ShowDialog()
+            form.Dispose()
         Catch exp As Exception
             form.Dispose()
         End Try
@@ -80,6 +81,7 @@ Public Class CustomDateTimePickerSample
 
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch exp As Exception
             form.Dispose()
         End Try
@@ -97,6 +99,7 @@ Public Class CustomDateTimePickerSample
 
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch exp As Exception
             form.Dispose()
         End Try
@@ -114,6 +117,7 @@ Public Class CustomDateTimePickerSample
 
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch exp As Exception
             form.Dispose()
         End Try
@@ -130,6 +134,7 @@ Public Class CustomDateTimePickerSample
 
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch exp As Exception
             form.Dispose()
         End Try

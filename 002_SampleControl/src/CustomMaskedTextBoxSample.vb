@@ -39,6 +39,7 @@ Public Class CustomMaskedTextBoxSample
         Dim frmIsEnterToNextControl As New IsEnterToNextControl
         Try
             frmIsEnterToNextControl.ShowDialog()
+            frmIsEnterToNextControl.Dispose()
         Catch ex As Exception
             frmIsEnterToNextControl.Dispose()
         End Try
@@ -52,6 +53,7 @@ Public Class CustomMaskedTextBoxSample
         Dim frmIsOriginalValueChanged As New IsOriginalValueChanged
         Try
             frmIsOriginalValueChanged.ShowDialog()
+            frmIsOriginalValueChanged.Dispose()
         Catch ex As Exception
             frmIsOriginalValueChanged.Dispose()
         End Try
@@ -61,6 +63,7 @@ Public Class CustomMaskedTextBoxSample
         Dim frmIsValueChanged As New IsValueChanged
         Try
             frmIsValueChanged.ShowDialog()
+            frmIsValueChanged.Dispose()
         Catch ex As Exception
             frmIsValueChanged.Dispose()
         End Try

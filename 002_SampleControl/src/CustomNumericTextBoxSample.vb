@@ -58,6 +58,7 @@ Public Class CustomNumericTextBoxSample
             ' ShowDialog blocks until the demonstration dialog is closed, so only one dialog is
             ' open at a time from this form.
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -67,6 +68,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New IsEnterToNextControl
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -80,6 +82,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New IsOriginalValueChanged
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -91,6 +94,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -100,6 +104,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -109,6 +114,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -118,6 +124,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -127,6 +134,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -140,6 +148,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try
@@ -149,6 +158,7 @@ Public Class CustomNumericTextBoxSample
         Dim pop As New IsOriginalValueChanged
         Try
             pop.ShowDialog()
+            pop.Dispose()
         Catch ex As Exception
             pop.Dispose()
         End Try

@@ -28,14 +28,14 @@ Public Class CustomNumericUpDownSample : Inherits SampleBaseForm
     Private Sub linkDisabledChangeColor_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkDisabledChangeColor.LinkClicked
         Dim form As New DisabledChangeColor
         ' ShowDialog blocks until the user closes the dialog.
-        Try : form.ShowDialog()
+        Try : form.ShowDialog() : form.Dispose()
         Catch ex As Exception : form.Dispose()
         End Try
     End Sub
 
     Private Sub linkIsEnterToNextControl_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkIsEnterToNextControl.LinkClicked
         Dim form As New IsEnterToNextControl
-        Try : form.ShowDialog()
+        Try : form.ShowDialog() : form.Dispose()
         Catch ex As Exception : form.Dispose()
         End Try
     End Sub
@@ -46,7 +46,7 @@ Public Class CustomNumericUpDownSample : Inherits SampleBaseForm
     ''' </summary>
     Private Sub linkIsOriginalValueChanged_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkIsOriginalValueChanged.LinkClicked, linkSetOriginalValue.LinkClicked
         Dim form As New IsOriginalValueChanged
-        Try : form.ShowDialog()
+        Try : form.ShowDialog() : form.Dispose()
         Catch ex As Exception : form.Dispose()
         End Try
     End Sub
@@ -57,7 +57,7 @@ Public Class CustomNumericUpDownSample : Inherits SampleBaseForm
     ''' </summary>
     Private Sub linkOriginalValue_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
         Dim form As New IsOriginalValueChanged
-        Try : form.ShowDialog()
+        Try : form.ShowDialog() : form.Dispose()
         Catch ex As Exception : form.Dispose()
         End Try
     End Sub

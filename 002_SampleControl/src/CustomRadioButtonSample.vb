@@ -31,6 +31,7 @@ Public Class CustomRadioButtonSample
             ' Modal: this handler waits here until the demo window is closed, and an exception
             ' from the window is caught and not passed on.
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             frm.Dispose()
         End Try
@@ -40,6 +41,7 @@ Public Class CustomRadioButtonSample
         Dim frm As New IsEnterToNextControl
         Try
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             frm.Dispose()
         End Try
@@ -53,6 +55,7 @@ Public Class CustomRadioButtonSample
         Dim frm As New IsOriginalValueChanged
         Try
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             frm.Dispose()
         End Try
@@ -65,6 +68,7 @@ Public Class CustomRadioButtonSample
         Dim frm As New IsOriginalValueChanged
         Try
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             frm.Dispose()
         End Try

@@ -25,6 +25,7 @@ Public Class CustomTabControlSample
         Try
             ' Modal: this handler returns only after the demo window closes.
             frm.ShowDialog()
+            frm.Dispose()
         Catch ex As Exception
             frm.Dispose()
         End Try

@@ -38,6 +38,7 @@ Public Class CustomTextBoxSample
         Dim form As DisabledChangeColor = New DisabledChangeColor
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -47,6 +48,7 @@ Public Class CustomTextBoxSample
         Dim form As IsEnterToNextControl = New IsEnterToNextControl
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -60,6 +62,7 @@ Public Class CustomTextBoxSample
         Dim form As IsOriginalValueChanged = New IsOriginalValueChanged
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -69,6 +72,7 @@ Public Class CustomTextBoxSample
         Dim form As IsValueChanged = New IsValueChanged
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -78,6 +82,7 @@ Public Class CustomTextBoxSample
         Dim form As MaxByteLength = New MaxByteLength
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -87,6 +92,7 @@ Public Class CustomTextBoxSample
         Dim form As RegexText = New RegexText
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try
@@ -96,6 +102,7 @@ Public Class CustomTextBoxSample
         Dim form As IsOriginalValueChanged = New IsOriginalValueChanged
         Try
             form.ShowDialog()
+            form.Dispose()
         Catch ex As Exception
             form.Dispose()
         End Try

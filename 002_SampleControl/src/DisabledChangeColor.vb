@@ -67,6 +67,7 @@ Public Class DisabledChangeColor
     Private Sub linklblSampleProgram_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linklblSampleProgram.LinkClicked
         Dim p As Process
         p = Process.Start("notepad.exe", Common.Constant.SampleProgramDir & Me.Text & ".txt")
+        If p IsNot Nothing Then p.Dispose()
     End Sub
 
 End Class

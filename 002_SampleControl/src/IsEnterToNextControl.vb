@@ -77,6 +77,7 @@ Public Class IsEnterToNextControl
         ' The file name is built from the form's Text, so changing it from "IsEnterToNextControl"
         ' breaks the lookup; no separator is added between directory and name.
         p = Process.Start("notepad.exe", Common.Constant.SampleProgramDir & Me.Text & ".txt")
+        If p IsNot Nothing Then p.Dispose()
     End Sub
 
 End Class

@@ -369,7 +369,7 @@ Partial Class IsOriginalValueChanged
         '
         'CustomDateTimePicker3
         '
-        Me.CustomDateTimePicker3.CustomFormat = "yyyy/MM/dd hh:mm:ss"
+        Me.CustomDateTimePicker3.CustomFormat = "yyyy/MM/dd HH:mm:ss"
         Me.CustomDateTimePicker3.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.CustomDateTimePicker3.Location = New System.Drawing.Point(170, 184)
         Me.CustomDateTimePicker3.Name = "CustomDateTimePicker3"

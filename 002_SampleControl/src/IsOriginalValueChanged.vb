@@ -161,5 +161,6 @@ Public Class IsOriginalValueChanged
         ' The file name comes from the form's Text, here "IsOriginalValueChanged.txt", so changing
         ' Text changes the file that opens.
         Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start("notepad.exe", SampleProgramDir & Me.Text & ".txt")
+        If proc IsNot Nothing Then proc.Dispose()
     End Sub
 End Class

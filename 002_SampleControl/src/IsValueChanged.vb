@@ -58,6 +58,7 @@ Public Class IsValueChanged
         ' The file name comes from the form's Text, so a Text of "IsValueChanged" opens
         ' "IsValueChanged.txt" in SampleProgramDir. Changing Text changes the file opened.
         p = System.Diagnostics.Process.Start("notepad.exe", Constant.SampleProgramDir & Me.Text & ".txt")
+        If p IsNot Nothing Then p.Dispose()
     End Sub
 
     Private Sub CustomTextBox3_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles CustomTextBox3.Validating

@@ -43,6 +43,7 @@ Public Class MaxByteLength
         'メモ帳でサンプルプログラム(VB)を開く
         Dim p As System.Diagnostics.Process = System.Diagnostics.Process.Start( _
             "notepad.exe", Common.Constant.SampleProgramDir & Me.Text & ".txt")
+        If p IsNot Nothing Then p.Dispose()
 
     End Sub
 End Class

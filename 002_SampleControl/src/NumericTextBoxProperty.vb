@@ -54,14 +54,14 @@ Public Class NumericTextBoxProperty
                                     ByVal e As System.EventArgs) _
                                     Handles CustomButton1.Click
 
-        Dim clr As System.Drawing.Color
+        Dim clr As System.Drawing.Color = Me.txtColor.ForeColor
         Dim cdlg As New ColorDialog
         If cdlg.ShowDialog() = DialogResult.OK Then
             clr = cdlg.Color
         End If
         cdlg.Dispose()
-        ' When the dialog is cancelled, clr still holds the default Color value, and that value is
-        ' assigned.
+        ' When the dialog is cancelled, clr still holds the colour chosen before, and that colour is
+        ' assigned again.
         Me.txtColor.ForeColor = clr
     End Sub
 
@@ -71,6 +71,8 @@ Public Class NumericTextBoxProperty
         Try
             With Me.CustomNumericTextBox1
                 .DecimalPlaces = CInt(Me.txtDecimalPlaces.Text)
+                ' A maximum below the current minimum is accepted only once the minimum is lowered.
+                If CDec(Me.txtMaximumValue.Text) < .MinimumValue Then .MinimumValue = CDec(Me.txtMinimumValue.Text)
                 .MaximumValue = CDec(Me.txtMaximumValue.Text)
                 .MinimumValue = CDec(Me.txtMinimumValue.Text)
                 ' CBool turns the selected "True" or "False" string into the Boolean.
@@ -90,5 +92,6 @@ Public Class NumericTextBoxProperty
         ' The file name comes from the form's Text, e.g. "NumericTextBoxProperty.txt" under
         ' SampleProgramDir, so changing Text changes which file Notepad opens.
         Dim myprocess As Process = Process.Start("notepad.exe", Common.Constant.SampleProgramDir & Me.Text & ".txt")
+        If myprocess IsNot Nothing Then myprocess.Dispose()
     End Sub
 End Class

@@ -82,5 +82,6 @@ Public Class RegexText
         ' The file name comes from the form caption, e.g. "InputMode-RegexText.txt", so changing
         ' Me.Text breaks the link.
         Dim ps As System.Diagnostics.Process = System.Diagnostics.Process.Start("notepad.exe", Constant.SampleProgramDir & Me.Text & ".txt")
+        If ps IsNot Nothing Then ps.Dispose()
     End Sub
 End Class

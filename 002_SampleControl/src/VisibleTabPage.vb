@@ -150,6 +150,7 @@ Public Class VisibleTabPage
         ' The file name comes from the form's Text, so "VisibleTabPage" opens VisibleTabPage.txt
         ' under SampleProgramDir, and changing the caption changes which file opens.
         Dim proc As System.Diagnostics.Process = System.Diagnostics.Process.Start("notepad.exe", Common.Constant.SampleProgramDir & Me.Text & ".txt")
+        If proc IsNot Nothing Then proc.Dispose()
 
     End Sub
 
