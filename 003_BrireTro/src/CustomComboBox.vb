@@ -11,10 +11,10 @@ Public Class CustomComboBox
     Implements CustomInterface.IOriginalValueChanged
 
     ' 貼り付け指示メッセージ
-    Const W_PASTE As Integer = 770
+    Const WM_PASTE As Integer = 770
 
     ' 有効/無効状態変更メッセージ
-    Private Const W_ENABLE As Integer = 10
+    Private Const WM_ENABLE As Integer = 10
 
 #Region "APIコール"
     ''' <summary>子チェイルを取得する</summary>
@@ -309,7 +309,7 @@ Public Class CustomComboBox
         Dim isEnable As Boolean
 
         Select Case m.Msg
-            Case W_ENABLE 'コントロールの Enabledプロパティが変更されたときに発生
+            Case WM_ENABLE 'コントロールの Enabledプロパティが変更されたときに発生
                 ' A nonzero wParam means the control is becoming enabled.
                 isEnable = CBool(CInt(m.WParam))
                 ' This runs for every enable or disable message, before the base control handles
@@ -556,7 +556,7 @@ Public Class CustomComboBox
         ' WM_PASTE is handled here and never forwarded to the edit's own procedure, so the
         ' unfiltered paste does not run and the text is not inserted twice.
         Select Case uMsg
-            Case W_PASTE
+            Case WM_PASTE
                 ' Text is inserted only by onPaste, so an override that does not call the base
                 ' version leaves the paste empty.
                 onPaste(New EventArgs)

@@ -39,7 +39,7 @@ Public Class CustomNumericTextBox
     ''' </summary>
     Private _BeforeForeColor As Color = ForeColor
 
-    Private Const W_PASTE As Integer = &H302
+    Private Const WM_PASTE As Integer = &H302
 
 #End Region
 
@@ -349,7 +349,7 @@ Public Class CustomNumericTextBox
         Dim isProcessed As Boolean = False
 
         Select Case m.Msg
-            Case W_PASTE
+            Case WM_PASTE
                 onPaste(New EventArgs)
                 isProcessed = True
         End Select

@@ -135,13 +135,13 @@ Imports BrireTro.CustomInterface
         ''' This is the Win32 WM_ENABLE message. A non-zero WParam means the window is being
         ''' enabled.
         ''' </summary>
-        Private Const W_ENABLE As Integer = &HA
+        Private Const WM_ENABLE As Integer = &HA
 
         Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
             Select Case m.Msg
                     ' Enabled が変更される直前
-                Case W_ENABLE
+                Case WM_ENABLE
                     Dim isEnabled As Boolean = CInt(m.WParam) <> 0
                     ' This runs before the base window procedure, so the colours are saved while
                     ' they still hold their enabled values.

@@ -40,7 +40,7 @@ Public Class CustomTextBox
     ''' <summary>
     ''' The Windows paste message (WM_PASTE); WndProc routes it to onPaste.
     ''' </summary>
-    Private Const W_PASTE As Integer = &H302
+    Private Const WM_PASTE As Integer = &H302
 #End Region
 
 #Region "コンストラクタ"
@@ -255,7 +255,7 @@ Public Class CustomTextBox
         Dim isProcessed As Boolean = False
 
         Select Case m.Msg
-            Case W_PASTE
+            Case WM_PASTE
                 onPaste(New EventArgs)
                 isProcessed = True
         End Select
