@@ -210,8 +210,7 @@ Public Class CustomCheckBox
         If System.Windows.Forms.Keys.Enter = e.KeyCode AndAlso Me._IsEnterToNextControl Then
             ' Only Shift alone moves backwards. Ctrl+Enter or Ctrl+Shift+Enter still moves
             ' forward.
-            Dim keyEventArgsModifiers = e.Modifiers
-            Dim forward As Boolean = (keyEventArgsModifiers <> System.Windows.Forms.Keys.Shift)
+            Dim forward As Boolean = (e.Modifiers <> System.Windows.Forms.Keys.Shift)
             Dim form As Form = Me.FindForm()
             ' Moves among tab-stop controls only, includes nested containers, and wraps after the
             ' last control.
@@ -236,14 +235,13 @@ Public Class CustomCheckBox
             Exit Sub
         End If
 
-        Dim nullColor As System.Drawing.Color
         If isEnabled = False Then
             ' Colours are saved on every disable, even when custom colours are off. BackColor is
             ' reset to an empty Color so it follows the parent again. ForeColor is saved but left
             ' as is.
             Me._SaveBackColor = Me.BackColor
             Me._SaveForeColor = Me.ForeColor
-            Me.BackColor = nullColor '背景色を既定に戻す
+            Me.BackColor = System.Drawing.Color.Empty '背景色を既定に戻す
         ElseIf Not Me._SaveBackColor.IsEmpty Then
             ' If enabling comes with no earlier disable, the saved fields are still empty, and
             ' the colours are left as they are.

@@ -538,7 +538,7 @@ Public Class CustomNumericTextBox
 
         ' Written through MyBase.Text, which skips the Text setter's range check and its own
         ' call back into FormatText.
-        MyBase.Text = String.Format("{0:" & format & "}", Convert.ToDecimal(MyBase.Text))
+        MyBase.Text = String.Format("{0:" & format & "}", decValue)
 
         ' Value strips the separators just inserted, so the sign is read from the formatted
         ' text.

@@ -205,7 +205,7 @@ Imports BrireTro.CustomInterface
                 ' The border is drawn last so that neither fill covers it.
                 r = Me.ClientRectangle
                 Dim p As New Pen(b)
-                g.DrawRectangle(p, Rectangle.Ceiling(Me.ClientRectangle))
+                g.DrawRectangle(p, r)
                 p.Dispose()
                 b.Dispose()
                 sf.Dispose()
@@ -252,7 +252,7 @@ Imports BrireTro.CustomInterface
         Protected Overrides Sub OnTextBoxKeyPress(ByVal source As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
             'ENTER移動が指示されている場合
             If _IsEnterToNextControl AndAlso _
-                e.KeyChar = Chr(13) Then
+                e.KeyChar = ControlChars.Cr Then
                 ' The inner text box receives the KeyPress for the same Enter separately.
                 ' Swallowing the carriage return here keeps it from being processed there.
                 e.Handled = True

@@ -275,8 +275,6 @@ Partial Public Class Line
                 'ダッシュ線4
                 Me.DrawSingleLine(DashStyle.Dot)
 
-                Exit Select
-
             ' Ridge draws the darkened colour on the top or left stripe and LineColor on the
             ' bottom or right stripe. Groove below uses the opposite order.
             Case LineStyleType.Ridge
@@ -422,22 +420,16 @@ Partial Public Class Line
     ''' グラデーション線描画処理
     ''' </summary>
     Private Sub DrawGradationLine()
-        Dim startPoint As Point
-        Dim endPoint As Point
         Dim rect As Rectangle
 
         '水平線
         If Me._Direction = DirectionType.Horizontal Then
-            startPoint = New Point(0, 0)
-            endPoint = New Point(Me.Width, 0)
             ' The whole line area is filled from GradationStartColor to LineColor along
             ' GradationMode. LinearGradientBrush throws on a rectangle with zero width or height,
             ' so a zero-length control cannot be painted here.
             rect = New Rectangle(0, 0, Me.Width, Me._LineWidth)
         Else
             '垂直線
-            startPoint = New Point(0, 0)
-            endPoint = New Point(0, Me.Height)
             rect = New Rectangle(0, 0, Me._LineWidth, Me.Height)
         End If
 
@@ -474,8 +466,7 @@ Partial Public Class Line
             b = 0
         End If
 
-        ' The values are already within 0 to 255, so CByte cannot overflow. Alpha is not carried
-        ' over, so the result is always opaque.
-        Return Color.FromArgb(CInt(CByte(r)), CInt(CByte(g)), CInt(CByte(b)))
+        ' Alpha is not carried over, so the result is always opaque.
+        Return Color.FromArgb(r, g, b)
     End Function
 End Class
