@@ -24,11 +24,11 @@ Public Class ButtonOnClick
     End Sub
 
     Private Sub CustomButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomButton2.Click
-        Dim monster As Long
+        Dim product As Long
         ' Runs 10,000,001 iterations on the UI thread, so the busy cursor stays visible.
         For cnt As Integer = 0 To 10000000
-            ' monster starts at 0, so the product stays 0 and never overflows Long.
-            monster = monster * cnt * cnt
+            ' product starts at 0, so it stays 0 and never overflows Long.
+            product = product * cnt * cnt
         Next
     End Sub
 

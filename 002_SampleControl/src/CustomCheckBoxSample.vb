@@ -95,7 +95,7 @@ Public Class CustomCheckBoxSample
     ''' The OriginalValue link also opens the IsOriginalValueChanged sample, the same dialog as the
     ''' two links handled above.
     ''' </summary>
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
+    Private Sub linkOriginalValue_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkOriginalValue.LinkClicked
         Dim IsOriginalValueChangedSample As New IsOriginalValueChanged
         Try
             IsOriginalValueChangedSample.ShowDialog()

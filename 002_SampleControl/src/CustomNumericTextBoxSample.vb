@@ -140,11 +140,7 @@ Public Class CustomNumericTextBoxSample
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Despite its name, this handler is attached to linkValue.LinkClicked, not to the lblValue
-    ''' label.
-    ''' </summary>
-    Private Sub lblValue_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkValue.LinkClicked
+    Private Sub linkValue_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkValue.LinkClicked
         Dim pop As New NumericTextBoxProperty
         Try
             pop.ShowDialog()

@@ -20,7 +20,7 @@ Public Class CustomTabControlSample
         lblVisiblePage.Text = "指定したページの表示/非表示を設定します。"
     End Sub
 
-    Private Sub linkOnClick_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkVisiblePage.LinkClicked
+    Private Sub linkVisiblePage_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkVisiblePage.LinkClicked
         Dim frm As New VisibleTabPage
         Try
             ' Modal: this handler returns only after the demo window closes.

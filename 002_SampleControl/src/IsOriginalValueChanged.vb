@@ -22,18 +22,18 @@ Public Class IsOriginalValueChanged
         strTitle = "IsOriginalValueChangedプロパティ/OriginalValueプロパティ/OriginalCheckedプロパティ"
         lblTitle.Text = strTitle
 
-        Dim strDesctiption As String
-        strDesctiption = "IsOriginalValueChangedプロパティ" + vbCrLf
-        strDesctiption = strDesctiption + "SetOriginalValueメソッドが呼び出されてからコントロールの値が変化したかどうかを示す値を取得します。" + vbCrLf
-        strDesctiption = strDesctiption + "True：変化した False:変化していない 既定値：False" + vbCrLf
-        strDesctiption = strDesctiption + "SetOriginalValueメソッドを呼び出さなかった場合はFalseを返します。" + vbCrLf
-        strDesctiption = strDesctiption + "" + vbCrLf
-        strDesctiption = strDesctiption + "OriginalValueプロパティ" + vbCrLf
-        strDesctiption = strDesctiption + "SetOriginalValueメソッドで記憶されている変更前の値を取得します。" + vbCrLf
-        strDesctiption = strDesctiption + "" + vbCrLf
-        strDesctiption = strDesctiption + "OriginalCheckプロパティ（DateTimePickerコントロールのみ）" + vbCrLf
-        strDesctiption = strDesctiption + "SetOriginalValueメソッドで記憶されている変更前のチェックの状態を取得します。" + vbCrLf
-        lblDescription.Text = strDesctiption
+        Dim strDescription As String
+        strDescription = "IsOriginalValueChangedプロパティ" + vbCrLf
+        strDescription = strDescription + "SetOriginalValueメソッドが呼び出されてからコントロールの値が変化したかどうかを示す値を取得します。" + vbCrLf
+        strDescription = strDescription + "True：変化した False:変化していない 既定値：False" + vbCrLf
+        strDescription = strDescription + "SetOriginalValueメソッドを呼び出さなかった場合はFalseを返します。" + vbCrLf
+        strDescription = strDescription + "" + vbCrLf
+        strDescription = strDescription + "OriginalValueプロパティ" + vbCrLf
+        strDescription = strDescription + "SetOriginalValueメソッドで記憶されている変更前の値を取得します。" + vbCrLf
+        strDescription = strDescription + "" + vbCrLf
+        strDescription = strDescription + "OriginalCheckプロパティ（DateTimePickerコントロールのみ）" + vbCrLf
+        strDescription = strDescription + "SetOriginalValueメソッドで記憶されている変更前のチェックの状態を取得します。" + vbCrLf
+        lblDescription.Text = strDescription
 
         'コントロールに値を設定する。
         Me.CustomTextBox1.Text = "1234567890"

@@ -22,14 +22,14 @@ Public Class IsValueChanged
         sTitle = "IsValueChangedプロパティ"
         lblTitle.Text = sTitle
 
-        Dim sDscription As String
-        sDscription = "Enterイベントで記憶した入力値と比較し、コントロールの値が変化したかどうかを示す値を取得します。" & vbCrLf
-        sDscription &= "True：変化した False:変化していない 既定値：False" & vbCrLf
-        lblDescription.Text = sDscription
+        Dim sDescription As String
+        sDescription = "Enterイベントで記憶した入力値と比較し、コントロールの値が変化したかどうかを示す値を取得します。" & vbCrLf
+        sDescription &= "True：変化した False:変化していない 既定値：False" & vbCrLf
+        lblDescription.Text = sDescription
 
-        Dim sDscription2 As String
-        sDscription2 = "以下のコントロールでは入力前の値と入力後の値が変化した場合のみValidating、Validated、Leaveイベントでメッセージを表示します。" & vbCrLf
-        lblDescription2.Text = sDscription2
+        Dim sDescription2 As String
+        sDescription2 = "以下のコントロールでは入力前の値と入力後の値が変化した場合のみValidating、Validated、Leaveイベントでメッセージを表示します。" & vbCrLf
+        lblDescription2.Text = sDescription2
     End Sub
 
 #End Region
